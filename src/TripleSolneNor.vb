@@ -81,7 +81,6 @@ Public Class TripleSolneNor
 
         Try
 
-            FullPath = FullPath.ToLower
             Dim sr As StreamReader = New StreamReader(FullPath, True)
             strContents = sr.ReadToEnd()
             sr.Close()
@@ -120,6 +119,7 @@ Public Class TripleSolneNor
         Try
 
             For Each NI In NetworkInterface.GetAllNetworkInterfaces
+                If NI.NetworkInterfaceType = NetworkInterfaceType.Loopback Then Continue For
 
                 NetAdd = NI.GetPhysicalAddress.ToString
                 MacAddress = NetAdd
