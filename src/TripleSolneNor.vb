@@ -161,30 +161,35 @@ Public Class TripleSolneNor
                 System.Windows.Forms.Application.Exit()
                 Return
             End If
-            Dim Res As String
-            Dim ComputerMac As String
-            Dim FileMac As String
-            Dim FileLicense As String
-            Res = CheckedUserId(LocateLisd_gif)
-            If Not Res = "" Then
-
-                ComputerMac = TextCodec(ReadMacAddress(), False)
-                FileLicense = GetLicenseFromFile(LocateLisd_gif)
-                Dim ParamFound As Boolean = CompareMacAddress(ComputerMac, ReadMacFromFilebyUserId(ftd_ssi, Res))
-                If ParamFound = True Then
-                    DeleteUserId(Res, LocateLisd_gif)
-
-                    If SaveTextToFile(Res + ComputerMac + FileLicense + "_" + System.Environment.MachineName.ToString + "_" + System.Environment.UserName.ToString, LocateLisd_gif) Then
-                        lblMsgToclient.Text = "כתיבה לקובץ בוצעה בהצלחה"
-                    End If
-
-                Else
-                    lblMsgToclient.Text = "שם מפתח לא תואם למחשב זה"
-                End If
-            End If
+            ChangeComputer()
 
         End If
 
+    End Sub
+
+    ' Change computer (radbtnChgMacAdd), after the Password check: rewrites this user's line where its key matches this computer.
+    Sub ChangeComputer()
+        Dim Res As String
+        Dim ComputerMac As String
+        Dim FileMac As String
+        Dim FileLicense As String
+        Res = CheckedUserId(LocateLisd_gif)
+        If Not Res = "" Then
+
+            ComputerMac = TextCodec(ReadMacAddress(), False)
+            FileLicense = GetLicenseFromFile(LocateLisd_gif)
+            Dim ParamFound As Boolean = CompareMacAddress(ComputerMac, ReadMacFromFilebyUserId(ftd_ssi, Res))
+            If ParamFound = True Then
+                DeleteUserId(Res, LocateLisd_gif)
+
+                If SaveTextToFile(Res + ComputerMac + FileLicense + "_" + System.Environment.MachineName.ToString + "_" + System.Environment.UserName.ToString, LocateLisd_gif) Then
+                    lblMsgToclient.Text = "כתיבה לקובץ בוצעה בהצלחה"
+                End If
+
+            Else
+                lblMsgToclient.Text = "שם מפתח לא תואם למחשב זה"
+            End If
+        End If
     End Sub
 
     Private Sub radbtnChgUsr_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radbtnChgUsr.CheckedChanged
@@ -217,7 +222,6 @@ Public Class TripleSolneNor
     End Sub
 
     Private Sub radbtnChgPath_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radbtnChgPath.CheckedChanged
-        Dim UserIdInFile() As String
         If radbtnChgPath.Checked = True Then
 
             Dim PWD As New Password
@@ -225,32 +229,38 @@ Public Class TripleSolneNor
                 System.Windows.Forms.Application.Exit()
                 Return
             End If
-            Dim NewPath As String
-
-            FolderBrowserDialog1.ShowDialog()
-            NewPath = FolderBrowserDialog1.SelectedPath
-
-
-            If txtBxUserId1.Text = "" Then
-                lblMsgToclient.Text = "כתיבה לקובץ ראשי נכשלה"
-                Return
-            End If
-
-
-            If SaveTextToFile(NewPath + System.Environment.NewLine + txtBxUserId1.Text, ftd_ssi, , False) Then
-                lblMsgToclient.Text = "כתיבה לקובץ ראשי בוצעה בהצלחה"
-
-            Else
-                lblMsgToclient.Text = "כתיבה לקובץ ראשי נכשלה"
-
-                Return
-
-            End If
-            UserIdInFile = Read_from_File(ftd_ssi)
-            txtBxUserId1.Text = UserIdInFile(1)
-            txtBxPath1.Text = UserIdInFile(0)
+            ChangePath()
 
         End If
+    End Sub
+
+    ' Change path (radbtnChgPath), after the Password check: ftd.ssi rewritten with the folder chosen.
+    Sub ChangePath()
+        Dim UserIdInFile() As String
+        Dim NewPath As String
+
+        FolderBrowserDialog1.ShowDialog()
+        NewPath = FolderBrowserDialog1.SelectedPath
+
+
+        If txtBxUserId1.Text = "" Then
+            lblMsgToclient.Text = "כתיבה לקובץ ראשי נכשלה"
+            Return
+        End If
+
+
+        If SaveTextToFile(NewPath + System.Environment.NewLine + txtBxUserId1.Text, ftd_ssi, , False) Then
+            lblMsgToclient.Text = "כתיבה לקובץ ראשי בוצעה בהצלחה"
+
+        Else
+            lblMsgToclient.Text = "כתיבה לקובץ ראשי נכשלה"
+
+            Return
+
+        End If
+        UserIdInFile = Read_from_File(ftd_ssi)
+        txtBxUserId1.Text = UserIdInFile(1)
+        txtBxPath1.Text = UserIdInFile(0)
     End Sub
 
     Private Sub BtnSendErrEmailOutlook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSendErrEmailOutlook.Click
@@ -411,6 +421,11 @@ Public Class TripleSolneNor
         Me.TopMost = True
 
 
+        ChangeModules()
+    End Sub
+
+    ' Change modules (btnChangeLicense), after the Password check: a new licence from the ticked modules.
+    Sub ChangeModules()
         If LicenseInfo() = "" Or LicenseInfo() = Nothing Then
             MessageBox.Show("קובץ רישיונות לא החזיר ערך", "קובץ רישיונות", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
@@ -443,7 +458,6 @@ Public Class TripleSolneNor
             License = License + "JIOP"
             NewLicense(LocateLisd_gif, , , License)
         End If
-
     End Sub
 
     Private Sub ckbxChangeUsrid_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ckbxChangeUsrid.CheckedChanged
