@@ -323,32 +323,7 @@ Public Class TripleSolneNor
         End If
 
 
-        Dim UserIdInFile() As String
-        Dim NewPath As String
-
-        FolderBrowserDialog1.ShowDialog()
-        NewPath = FolderBrowserDialog1.SelectedPath
-
-
-        If txtBxUserId1.Text = "" Then
-            lblMsgToclient.Text = "כתיבה לקובץ ראשי נכשלה"
-            Return
-        End If
-
-
-        If SaveTextToFile(NewPath + System.Environment.NewLine + txtBxUserId1.Text, ftd_ssi, , False) Then
-            lblMsgToclient.Text = "כתיבה לקובץ ראשי בוצעה בהצלחה"
-
-        Else
-            lblMsgToclient.Text = "כתיבה לקובץ ראשי נכשלה"
-
-            Return
-
-        End If
-        UserIdInFile = Read_from_File(ftd_ssi)
-
-        txtBxUserId1.Text = UserIdInFile(1)
-        txtBxPath1.Text = UserIdInFile(0)
+        ChangePath()
     End Sub
 
 
@@ -361,27 +336,7 @@ Public Class TripleSolneNor
             System.Windows.Forms.Application.Exit()
             Return
         End If
-        Dim Res As String
-        Dim ComputerMac As String
-        Dim FileMac As String
-        Dim FileLicense As String
-        Res = CheckedUserId(LocateLisd_gif)
-        If Not Res = "" Then
-
-            ComputerMac = TextCodec(ReadMacAddress(), False)
-            FileLicense = GetLicenseFromFile(LocateLisd_gif)
-            Dim ParamFound As Boolean = CompareMacAddress(ComputerMac, ReadMacFromFilebyUserId(ftd_ssi, Res))
-            If ParamFound = True Then
-                DeleteUserId(Res, LocateLisd_gif)
-
-                If SaveTextToFile(Res + ComputerMac + FileLicense + "_" + System.Environment.MachineName.ToString + "_" + System.Environment.UserName.ToString, LocateLisd_gif) Then
-                    lblMsgToclient.Text = "כתיבה לקובץ בוצעה בהצלחה"
-                End If
-
-            Else
-                lblMsgToclient.Text = "שם מפתח לא תואם למחשב זה"
-            End If
-        End If
+        ChangeComputer()
 
     End Sub
 
