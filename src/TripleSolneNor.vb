@@ -19,7 +19,7 @@ Public Class TripleSolneNor
         If File.Exists(RootDirpath + "\" + "Triple-A.exe") Then
             If File.Exists(ftd_ssi) Then
                 FTD = Read_from_File(ftd_ssi)
-                If FTD.Length > 0 Then
+                If FTD.Length > 1 Then
                     txtBxUserId1.Text = FTD(1)
                     txtBxPath1.Text = FTD(0)
                 Else
@@ -217,8 +217,10 @@ Public Class TripleSolneNor
 
         End If
         UserIdInFile = Read_from_File(ftd_ssi)
-        txtBxUserId1.Text = UserIdInFile(1)
-        txtBxPath1.Text = UserIdInFile(0)
+        If UserIdInFile IsNot Nothing AndAlso UserIdInFile.Length > 1 Then
+            txtBxUserId1.Text = UserIdInFile(1)
+            txtBxPath1.Text = UserIdInFile(0)
+        End If
     End Sub
 
     Private Sub radbtnChgPath_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radbtnChgPath.CheckedChanged
@@ -613,7 +615,7 @@ Public Class TripleSolneNor
     End Sub
 
     Function IsNumeric(ByVal str As String)
-        Dim r As Regex = New Regex("\d+")
+        Dim r As Regex = New Regex("^\d+$")
         'the \d notation signifies a digit class
         Dim m As Match = r.Match(str)
         If m.Success Then 'and we could get the actual matched values
@@ -731,6 +733,7 @@ Public Class TripleSolneNor
 
         Dim FTD() As String
         FTD = Read_from_File(ftd_ssi)
+        If FTD Is Nothing OrElse FTD.Length < 2 Then Return False
         Dim FileLicense As Boolean = False
 
         For i = 0 To (LSD.Length - 1) ' write all lines in user file

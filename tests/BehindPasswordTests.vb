@@ -30,6 +30,22 @@ Public Class BehindPasswordTests
     End Sub
 
     <Fact>
+    Public Sub ChangeUserLeavesTheFilesAndFieldsWhereFtdSsiHasNoUserId()
+        Dim Bob = "12345" & ThisKey & "FILENGiLGN_PC1_bob"
+        WriteLisd(Data, Bob)
+        File.WriteAllText(FtdSsi, Data & vbCrLf)
+        Form.Show()
+        Form.txtBxUserId1.Text = "67890"
+        ' Unchecking the radio button runs its handler too.
+        GetType(RadioButton).GetMethod("OnCheckedChanged", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Form.radbtnChgUsr, {EventArgs.Empty})
+
+        Assert.Equal("67890", Form.txtBxUserId1.Text)
+        Assert.Equal(False, Form.ChangeUserId(Form.txtBxUserId1.Text, Form.LocateLisd_gif()))
+        Assert.Equal({Bob}, ReadLisd(Data))
+        Assert.Equal({Data}, File.ReadAllLines(FtdSsi))
+    End Sub
+
+    <Fact>
     Public Sub NewLicenseReplacesTheUsersLineWithTheDefaultLicence()
         Dim Ann = "54321" & OtherKey & "fILENGiLGN_PC2_ann"
         WriteLisd(Data, "12345" & ThisKey & "fIlengiLGN_PC1_bob", Ann)
