@@ -684,10 +684,10 @@ Public Class TripleSolneNor
         FTD = Read_from_File(ftd_ssi)
         LSD = Read_from_File(Fullpath)
         Dim UserId As String = ""
-        UserId = FTD(1)
+        If FTD IsNot Nothing AndAlso FTD.Length > 1 Then UserId = FTD(1)
 
 
-        If Not LSD Is Nothing Then
+        If Not LSD Is Nothing And Not UserId = "" Then
             For i = 0 To (LSD.Length - 1)
                 If LSD(i).ToString.Contains(FTD(1)) Then
 

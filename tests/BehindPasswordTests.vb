@@ -30,7 +30,7 @@ Public Class BehindPasswordTests
     End Sub
 
     <Fact>
-    Public Sub ChangeUserLeavesTheFilesAndFieldsWhereFtdSsiHasNoUserId()
+    Public Sub ChangeUserAndNewLicenseLeaveTheFilesWhereFtdSsiHasNoUserId()
         Dim Bob = "12345" & ThisKey & "FILENGiLGN_PC1_bob"
         WriteLisd(Data, Bob)
         File.WriteAllText(FtdSsi, Data & vbCrLf)
@@ -41,8 +41,13 @@ Public Class BehindPasswordTests
 
         Assert.Equal("67890", Form.txtBxUserId1.Text)
         Assert.Equal(False, Form.ChangeUserId(Form.txtBxUserId1.Text, Form.LocateLisd_gif()))
+        Dim NewLicense = GetType(TripleSolneNor).GetMethod("NewLicense", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        NewLicense.Invoke(Form, {Form.LocateLisd_gif(), "", False, "FILENGiLGN"})
+        File.WriteAllText(FtdSsi, Data & vbCrLf & vbCrLf)
+        NewLicense.Invoke(Form, {Form.LocateLisd_gif(), "", False, "FILENGiLGN"})
+
         Assert.Equal({Bob}, ReadLisd(Data))
-        Assert.Equal({Data}, File.ReadAllLines(FtdSsi))
+        Assert.Equal("אין מספר משתמש בקובץ המקומי", Form.lblMsgToclient.Text)
     End Sub
 
     <Fact>
