@@ -99,7 +99,6 @@ Public Class TripleSolneNor
         Dim bAns As Boolean = False
         Dim objReader As StreamWriter
         Dim Eof_strData As String = System.Environment.NewLine
-        Dim sErrMsg As String = ""
 
         Try
             objReader = New StreamWriter(FullPath, Append) ' !!append true!!
@@ -171,7 +170,6 @@ Public Class TripleSolneNor
     Sub ChangeComputer()
         Dim Res As String
         Dim ComputerMac As String
-        Dim FileMac As String
         Dim FileLicense As String
         Res = CheckedUserId(LocateLisd_gif)
         If Not Res = "" Then
@@ -521,7 +519,6 @@ Public Class TripleSolneNor
                     urlAddress = "mailto:support@helpdesk.example;service@helpdesk.example?subject=Triple-A Problem&body=שים את הקובץ MyZipFile.zip כאן.תודה."
                     Process.Start(urlAddress)
 
-                    urlAddress = RootDirpath
                     System.Threading.Thread.Sleep(1000)
                     Process.Start("explorer.exe", RootDirpath)
                 End If
@@ -633,14 +630,12 @@ Public Class TripleSolneNor
         Dim SearchString As String = LocateLisd_gif()
 
         Dim FileArray() As String = Read_from_File(SearchString)
-        Dim LineIdx As Integer
 
         MacAddressLineFileStr = ""
         If FileArray IsNot Nothing Then
             For FileIter = 00 To FileArray.Length - 1
                 If FileArray(FileIter).Contains(ComputerMac) Then
                     MacAddressLineFileStr = FileArray(FileIter)
-                    LineIdx = FileIter
                     FileArray(FileIter) = ""
                 End If
             Next
@@ -713,7 +708,6 @@ Public Class TripleSolneNor
 
     Function ChangeUserId(ByVal NewUserId As String, ByVal FullPath As String)
 
-        Dim SSI() As String
         Dim i As Integer
         Dim HoldStr As String
         Dim NewStr As String
@@ -734,7 +728,6 @@ Public Class TripleSolneNor
         Dim FTD() As String
         FTD = Read_from_File(ftd_ssi)
         If FTD Is Nothing OrElse FTD.Length < 2 Then Return False
-        Dim FileLicense As Boolean = False
 
         For i = 0 To (LSD.Length - 1) ' write all lines in user file
             If LSD(i).Contains(FTD(1)) And Not FTD(1) = "" Then
@@ -783,7 +776,6 @@ Public Class TripleSolneNor
     Function CheckedUserId(ByVal fullPath As String) As String
         Dim Fstr As String
         Dim FileContents As String = GetFileContents(fullPath)
-        Dim StString As String
 
         If FileContents = "" Then lblMsgToclient.Text = "תוכן קובץ הרשאות לא ניתן לקריאה/ריק"
         Fstr = Nothing
@@ -846,8 +838,6 @@ Public Class TripleSolneNor
 
 
     Sub UsersLicensesList()
-        Dim UsersIDList() As String
-        Dim ClbxItem As String
         CheckedListBoxUsers.Items.Clear()
         GetUserIdFromFile(LocateLisd_gif)
 
