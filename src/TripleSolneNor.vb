@@ -3,7 +3,7 @@ Imports System.Text
 Imports System.Text.RegularExpressions
 Imports System.Net.NetworkInformation
 Public Class TripleSolneNor
-    Public RootDirpath As String = System.Windows.Forms.Application.StartupPath.ToString
+    Public RootDirpath As String = System.Windows.Forms.Application.StartupPath
     Dim ftd_ssi As String = RootDirpath + "\ftd.ssi"
     Public VelrovikPhoneNo As String = " 03-5550100  שלוחה 1 "
 
@@ -204,7 +204,6 @@ Public Class TripleSolneNor
             Dim NewUserid As String
 
             If Not txtBxUserId1.Text = "" Then
-                NewUserid = ""
                 NewUserid = txtBxUserId1.Text
                 If ChangeUserId(NewUserid, LocateLisd_gif) = False Then
                     lblMsgToclient.Text = "לא ניתן לשנות שם משתמש"
@@ -269,7 +268,6 @@ Public Class TripleSolneNor
             Dim Cmd As String
             Dim q As String
             q = Chr(34)
-            Cmd = ""
             Cmd = " /c ipm.note /m " + q + "support@helpdesk.example; service@helpdesk.example?subject=Triple-A Problem&body=שלום, אשמח אם תקלה זאת תתוקן. תודה. " + System.Environment.UserName.ToString + q + " /a " + q + Chr(99) + Chr(58) + Chr(92) + Chr(116) + Chr(114) + Chr(105) + Chr(112) + Chr(108) + Chr(101) + Chr(45) + Chr(97) + Chr(92) + "log.txt" + q
 
             Process.Start(“Outlook.exe”, Cmd)
@@ -426,7 +424,6 @@ Public Class TripleSolneNor
             Dim NewUserid As String
 
 
-            NewUserid = ""
             NewUserid = txtBxUserId1.Text
             If ChangeUserId(NewUserid, LocateLisd_gif) = False Then
                 Return
@@ -509,8 +506,7 @@ Public Class TripleSolneNor
                     Dim Cmd As String
                     Dim q As String
                     q = Chr(34)
-                    Cmd = ""
-                    Cmd = " /c ipm.note /m " + q + "support@helpdesk.example; service@helpdesk.example?subject=Triple-A Problem&body=שלום, אשמח אם תקלה זאת תתוקן. תודה. " + System.Environment.UserName.ToString + q + " /a " + q + zipFileName + q
+                    Cmd = " /c ipm.note /m " + q + "support@helpdesk.example; service@helpdesk.example?subject=Triple-A Problem&body=שלום, אשמח אם תקלה זאת תתוקן. תודה. " + System.Environment.UserName + q + " /a " + q + zipFileName + q
 
                     Process.Start(“Outlook.exe”, Cmd)
 
@@ -549,9 +545,8 @@ Public Class TripleSolneNor
 
                 File.Delete(ftd_ssi)
                 Dim UserIdWrite As String
-                Dim FileWriter = New Object
                 UserIdWrite = NewPath + System.Environment.NewLine + UserIdInFile
-                FileWriter = New StreamWriter(ftd_ssi, False)
+                Dim FileWriter As New StreamWriter(ftd_ssi, False)
                 FileWriter.Write(UserIdWrite + System.Environment.NewLine)
                 FileWriter.Close()
                 lblMsgToclient.Text = "כתיבת קובץ ראשי בוצעה בהצלחה"
@@ -574,17 +569,17 @@ Public Class TripleSolneNor
         Dim part As String = "%0A"
 
         CompInfo = CompInfo + System.Environment.OSVersion.ToString + part
-        CompInfo = CompInfo + System.Environment.UserName.ToString + part
+        CompInfo = CompInfo + System.Environment.UserName + part
         CompInfo = CompInfo + System.Environment.Version.ToString + part
         CompInfo = CompInfo + Mid(System.Environment.TickCount / (1000 * 60 * 60), 1, 5) + " :Hours" + part
-        CompInfo = CompInfo + System.Environment.SystemDirectory.ToString + part
-        CompInfo = CompInfo + System.Environment.MachineName.ToString + part
-        CompInfo = CompInfo + System.Environment.CurrentDirectory.ToString + part
-        CompInfo = CompInfo + System.Environment.UserDomainName.ToString + part
+        CompInfo = CompInfo + System.Environment.SystemDirectory + part
+        CompInfo = CompInfo + System.Environment.MachineName + part
+        CompInfo = CompInfo + System.Environment.CurrentDirectory + part
+        CompInfo = CompInfo + System.Environment.UserDomainName + part
         CompInfo = CompInfo + System.Environment.WorkingSet.ToString + part
 
-        CompInfo = CompInfo + System.Environment.CommandLine.ToString + part
-        Return (CompInfo)
+        CompInfo = CompInfo + System.Environment.CommandLine + part
+        Return CompInfo
 
     End Function
 
@@ -633,7 +628,7 @@ Public Class TripleSolneNor
 
         MacAddressLineFileStr = ""
         If FileArray IsNot Nothing Then
-            For FileIter = 00 To FileArray.Length - 1
+            For FileIter = 0 To FileArray.Length - 1
                 If FileArray(FileIter).Contains(ComputerMac) Then
                     MacAddressLineFileStr = FileArray(FileIter)
                     FileArray(FileIter) = ""
@@ -684,7 +679,7 @@ Public Class TripleSolneNor
 
         If Not LSD Is Nothing And Not UserId = "" Then
             For i = 0 To (LSD.Length - 1)
-                If LSD(i).ToString.Contains(FTD(1)) Then
+                If LSD(i).Contains(FTD(1)) Then
 
                     DeleteUserId(FTD(1), Fullpath)
 
@@ -879,7 +874,6 @@ Public Class TripleSolneNor
 
 
                 Dim i As Integer
-                i = 0
                 For i = 0 To LSD.Length - 1
                     If Not LSD(i) = "" And LSD(i).Length >= 39 Then 'for RUS
                         UserIdList = LSD(i).Substring(0, 5) + LSD(i).Substring(39, LSD(i).Length - 39)

@@ -3,7 +3,7 @@ Public Class lisd
     ''' Field initializers run in declaration order before New, so RootDirpath and ftd_ssi must stay
     ''' above lisd_gifPath, which reads them during construction.
     ''' </summary>
-    Dim RootDirpath As String = System.Windows.Forms.Application.StartupPath.ToString()
+    Dim RootDirpath As String = System.Windows.Forms.Application.StartupPath
     Dim ftd_ssi As String = RootDirpath + "\ftd.ssi"
     Dim lisd_gifPath As String = LocateLisd_gif()
     Public Sub New()
@@ -22,8 +22,8 @@ Public Class lisd
         For i = 0 To lines.Length - 1
 
             ' Blank lines are dropped, so saving rewrites the file without them.
-            If lines(i).ToString() <> "" Then
-                TextBoxlisd_gif.Text = TextBoxlisd_gif.Text + lines(i).ToString() + System.Environment.NewLine
+            If lines(i) <> "" Then
+                TextBoxlisd_gif.Text = TextBoxlisd_gif.Text + lines(i) + System.Environment.NewLine
             End If
 
         Next
@@ -104,8 +104,8 @@ Public Class lisd
         If lines Is Nothing Then Return
 
         For i = 0 To lines.Length - 1
-            If lines(i).ToString() <> "" Then
-                TextBoxlisd_gif.Text = TextBoxlisd_gif.Text + lines(i).ToString() + System.Environment.NewLine
+            If lines(i) <> "" Then
+                TextBoxlisd_gif.Text = TextBoxlisd_gif.Text + lines(i) + System.Environment.NewLine
             End If
         Next
     End Sub
