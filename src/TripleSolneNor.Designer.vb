@@ -30,7 +30,7 @@ Partial Class TripleSolneNor
         Me.lblMsgToclient = New System.Windows.Forms.Label()
         Me.btnExit = New System.Windows.Forms.Button()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
-        Me.radbtnNewLicense = New System.Windows.Forms.TabControl()
+        Me.TabControlMain = New System.Windows.Forms.TabControl()
         Me.InfoTab = New System.Windows.Forms.TabPage()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.CheckedListBoxUsers = New System.Windows.Forms.CheckedListBox()
@@ -77,7 +77,7 @@ Partial Class TripleSolneNor
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel1.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
-        Me.radbtnNewLicense.SuspendLayout()
+        Me.TabControlMain.SuspendLayout()
         Me.InfoTab.SuspendLayout()
         Me.GroupBox5.SuspendLayout()
         Me.LicenseTab.SuspendLayout()
@@ -140,7 +140,7 @@ Partial Class TripleSolneNor
         'GroupBox1
         '
         Me.GroupBox1.BackColor = System.Drawing.Color.White
-        Me.GroupBox1.Controls.Add(Me.radbtnNewLicense)
+        Me.GroupBox1.Controls.Add(Me.TabControlMain)
         Me.GroupBox1.Location = New System.Drawing.Point(12, 75)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(729, 389)
@@ -148,17 +148,17 @@ Partial Class TripleSolneNor
         Me.GroupBox1.TabStop = False
         Me.GroupBox1.Text = "Triple-A xChange Information"
         '
-        'radbtnNewLicense
+        'TabControlMain
         '
-        Me.radbtnNewLicense.Controls.Add(Me.InfoTab)
-        Me.radbtnNewLicense.Controls.Add(Me.LicenseTab)
-        Me.radbtnNewLicense.Controls.Add(Me.tabPageSSI)
-        Me.radbtnNewLicense.Location = New System.Drawing.Point(54, 35)
-        Me.radbtnNewLicense.Name = "radbtnNewLicense"
-        Me.radbtnNewLicense.RightToLeftLayout = True
-        Me.radbtnNewLicense.SelectedIndex = 0
-        Me.radbtnNewLicense.Size = New System.Drawing.Size(642, 348)
-        Me.radbtnNewLicense.TabIndex = 1
+        Me.TabControlMain.Controls.Add(Me.InfoTab)
+        Me.TabControlMain.Controls.Add(Me.LicenseTab)
+        Me.TabControlMain.Controls.Add(Me.tabPageSSI)
+        Me.TabControlMain.Location = New System.Drawing.Point(54, 35)
+        Me.TabControlMain.Name = "TabControlMain"
+        Me.TabControlMain.RightToLeftLayout = True
+        Me.TabControlMain.SelectedIndex = 0
+        Me.TabControlMain.Size = New System.Drawing.Size(642, 348)
+        Me.TabControlMain.TabIndex = 1
         '
         'InfoTab
         '
@@ -638,7 +638,7 @@ Partial Class TripleSolneNor
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)
-        Me.radbtnNewLicense.ResumeLayout(False)
+        Me.TabControlMain.ResumeLayout(False)
         Me.InfoTab.ResumeLayout(False)
         Me.InfoTab.PerformLayout()
         Me.GroupBox5.ResumeLayout(False)
@@ -660,7 +660,7 @@ Partial Class TripleSolneNor
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lblMsgToclient As System.Windows.Forms.Label
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
-    Friend WithEvents radbtnNewLicense As System.Windows.Forms.TabControl
+    Friend WithEvents TabControlMain As System.Windows.Forms.TabControl
     Friend WithEvents InfoTab As System.Windows.Forms.TabPage
     Friend WithEvents BtnSendErrEmailOutlook As System.Windows.Forms.Button
     Friend WithEvents btnCompInfo As System.Windows.Forms.Button
