@@ -35,7 +35,7 @@ Public Class TripleSolneNor
 
     Function LocateLisd_gif() As String
         Dim FTD() As String
-        Dim FullFTDurl As String
+        Dim LisdPath As String
 
         If Not File.Exists(ftd_ssi) Then
             lblMsgToclient.Text = "אין קובץ הפעלה ראשוני. התקשרו לתמיכה 03-5550100. SSI"
@@ -44,10 +44,10 @@ Public Class TripleSolneNor
 
         FTD = Read_from_File(ftd_ssi)
         If FTD.Length > 0 Then
-            FullFTDurl = FTD(0)
-            If FullFTDurl <> "" Then
-                FullFTDurl += "\lisd.gif"
-                Return FullFTDurl
+            LisdPath = FTD(0)
+            If LisdPath <> "" Then
+                LisdPath += "\lisd.gif"
+                Return LisdPath
             Else
                 lblMsgToclient.Text = "נדרשת יצירת קובץ ראשי חדש"
                 Return ""
@@ -97,13 +97,13 @@ Public Class TripleSolneNor
                       Optional ByVal ErrInfo As String = "", _
                       Optional ByVal Append As Boolean = True) As Boolean
         Dim bAns As Boolean = False
-        Dim objReader As StreamWriter
+        Dim objWriter As StreamWriter
         Dim Eof_strData As String = System.Environment.NewLine
 
         Try
-            objReader = New StreamWriter(FullPath, Append) ' !!append true!!
-            objReader.Write(strData + Eof_strData)
-            objReader.Close()
+            objWriter = New StreamWriter(FullPath, Append) ' !!append true!!
+            objWriter.Write(strData + Eof_strData)
+            objWriter.Close()
             bAns = True
         Catch Ex As Exception
             ErrInfo = Ex.Message
@@ -168,19 +168,19 @@ Public Class TripleSolneNor
 
     ' Change computer (radbtnChgMacAdd), after the Password check: rewrites this user's line where its key matches this computer.
     Sub ChangeComputer()
-        Dim Res As String
+        Dim UserId As String
         Dim ComputerMac As String
         Dim FileLicense As String
-        Res = CheckedUserId(LocateLisd_gif)
-        If Not Res = "" Then
+        UserId = CheckedUserId(LocateLisd_gif)
+        If Not UserId = "" Then
 
             ComputerMac = TextCodec(ReadMacAddress(), False)
             FileLicense = GetLicenseFromFile(LocateLisd_gif)
-            Dim ParamFound As Boolean = CompareMacAddress(ComputerMac, ReadMacFromFilebyUserId(ftd_ssi, Res))
+            Dim ParamFound As Boolean = CompareMacAddress(ComputerMac, ReadMacFromFilebyUserId(ftd_ssi, UserId))
             If ParamFound = True Then
-                DeleteUserId(Res, LocateLisd_gif)
+                DeleteUserId(UserId, LocateLisd_gif)
 
-                If SaveTextToFile(Res + ComputerMac + FileLicense + "_" + System.Environment.MachineName.ToString + "_" + System.Environment.UserName.ToString, LocateLisd_gif) Then
+                If SaveTextToFile(UserId + ComputerMac + FileLicense + "_" + System.Environment.MachineName.ToString + "_" + System.Environment.UserName.ToString, LocateLisd_gif) Then
                     lblMsgToclient.Text = "כתיבה לקובץ בוצעה בהצלחה"
                 End If
 
@@ -352,7 +352,7 @@ Public Class TripleSolneNor
         Me.Show()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompInfo.Click
+    Private Sub btnCompInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompInfo.Click
 
         Dim CompInfo As New ComputerInformation
         CompInfo.Show()
@@ -622,9 +622,9 @@ Public Class TripleSolneNor
     Function CheckDuplicatedMacAddressInLISD_LSB() As Boolean
         Dim ComputerMac As String = TextCodec(ReadMacAddress(), False)
         Dim MacAddressLineFileStr As String
-        Dim SearchString As String = LocateLisd_gif()
+        Dim LisdPath As String = LocateLisd_gif()
 
-        Dim FileArray() As String = Read_from_File(SearchString)
+        Dim FileArray() As String = Read_from_File(LisdPath)
 
         MacAddressLineFileStr = ""
         If FileArray IsNot Nothing Then
@@ -637,8 +637,8 @@ Public Class TripleSolneNor
 
             Dim FileContents As String = String.Join(System.Environment.NewLine, FileArray)
 
-            SaveTextToFile(FileContents, SearchString, , False)
-            SaveTextToFile(MacAddressLineFileStr, SearchString)
+            SaveTextToFile(FileContents, LisdPath, , False)
+            SaveTextToFile(MacAddressLineFileStr, LisdPath)
 
         Else
             lblMsgToclient.Text = "קריאה מקובץ הרשאות נכשלה"

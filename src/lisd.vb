@@ -66,15 +66,15 @@ Public Class lisd
             Optional ByVal ErrInfo As String _
             = "") As Boolean
         Dim bAns As Boolean
-        Dim objReader As System.IO.StreamWriter
+        Dim objWriter As System.IO.StreamWriter
         bAns = False
         Try
-            objReader = New System.IO.StreamWriter(FullPath, False)
+            objWriter = New System.IO.StreamWriter(FullPath, False)
 
             ' The text already ends with a newline, so the file gains one empty last line, which
             ' the next load skips.
-            objReader.Write(strData + System.Environment.NewLine)
-            objReader.Close()
+            objWriter.Write(strData + System.Environment.NewLine)
+            objWriter.Close()
             bAns = True
 
 
@@ -111,9 +111,9 @@ Public Class lisd
     End Sub
 
     Private Sub btnDosEditor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDosEditor.Click
-        Dim ff As String = LocateLisd_gif()
+        Dim LisdPath As String = LocateLisd_gif()
         ' Quotes keep a path with spaces as one argument to edit.
-        ff = Chr(34) + ff + Chr(34)
-        System.Diagnostics.Process.Start("edit", ff)
+        LisdPath = Chr(34) + LisdPath + Chr(34)
+        System.Diagnostics.Process.Start("edit", LisdPath)
     End Sub
 End Class
